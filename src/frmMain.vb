@@ -128,6 +128,77 @@ Partial Friend Class frmMain
 		End If
 	End Sub
 	
+	' On starts automatic recording mode; off ends it and saves a recording in progress.
+	Private Sub SwitchButtonItem1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+		If SwitchButtonItem1.Value = True Then
+			automode = 1
+			LabelItem1.Text = "Automatic recording is on, waiting for a preview..."
+			LabelItem1.Image = PictureBox1.Image
+			Timer3.Start()
+		Else
+			automode = 0
+			If isrecording = 1 Then
+				StopRecording()
+			End If
+			Timer3.Stop()
+			LabelItem1.ForeColor = Color.White
+			LabelItem1.Text = "Automatic recording is off"
+		End If
+	End Sub
+	
+	' A preview that iTunes starts is recorded until iTunes stops. The track just recorded is
+	' not recorded again until iTunes has stopped or plays another track.
+	Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+		If automode = 0 Then Exit Sub
+		Dim playing As Boolean = iTunesApp.PlayerState = iTunesLib.ITPlayerState.ITPlayerStatePlaying
+		
+		If isrecording = 1 Then
+			If playing = False Then
+				StopRecording()
+			End If
+		ElseIf playing = False Then
+			songname = ""
+		ElseIf iTunesApp.CurrentTrack.Name <> songname Or iTunesApp.CurrentTrack.Artist <> artistname Then
+			songname = iTunesApp.CurrentTrack.Name
+			artistname = iTunesApp.CurrentTrack.Artist
+			albumname = iTunesApp.CurrentTrack.Album
+			Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "iTunes Previews")
+			IO.Directory.CreateDirectory(folder)
+			filename = artistname & " - " & songname & ".mp3"
+			For Each c As Char In IO.Path.GetInvalidFileNameChars
+				filename = filename.Replace(c, "_"c)
+			Next
+			filename = IO.Path.Combine(folder, filename)
+			player2.OpenFile("wavein://", libZPlay.TStreamFormat.sfAutodetect)
+			player2.SetWaveOutFile(filename, libZPlay.TStreamFormat.sfMp3, False)
+			player2.StartPlayback()
+			isrecording = 1
+			Timer4.Start()
+			LabelItem1.Text = "Recording: " & artistname & " - " & songname
+			LabelItem1.Image = PictureBox2.Image
+		End If
+	End Sub
+	
+	' A recording still going when a preview's length has passed is ended.
+	Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
+		StopRecording()
+	End Sub
+	
+	' Ends the recording in progress and writes the track's title, artist and album into its file.
+	Private Sub StopRecording()
+		Timer4.Stop()
+		player2.StopPlayback()
+		player2.Close()
+		isrecording = 0
+		Dim mp3 As TagLib.File = TagLib.File.Create(filename)
+		mp3.Tag.Title = songname
+		mp3.Tag.Performers = New String() {artistname}
+		mp3.Tag.Album = albumname
+		mp3.Save()
+		LabelItem1.Text = "Saved " & IO.Path.GetFileName(filename) & ", waiting for the next preview..."
+		LabelItem1.Image = PictureBox1.Image
+	End Sub
+	
 	Private Sub ButtonItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem1.Click
 		Dim result As Object
 		' TopMost is cleared so the About dialog is not hidden under this form.
@@ -163,13 +234,13 @@ Partial Friend Class frmMain
 
         strCount = strLocation.Length - 1
 
-        ' This walks back to the last backslash. For example, "C:\App\x.exe" leaves "C:\App", the
-        ' folder the help file is expected in.
-        While strLocation.Substring(strCount, 1) <> "\"
+        ' This walks back to the last directory separator. For example, "C:\App\x.exe" leaves "C:\App",
+        ' the folder the help file is expected in.
+        While strLocation.Substring(strCount, 1) <> IO.Path.DirectorySeparatorChar
             strCount -= 1
         End While
 
-        Help.ShowHelp(Me, strLocation.Substring(0, strCount) & "\itunesrecorder.chm", HelpNavigator.TableOfContents)
+        Help.ShowHelp(Me, strLocation.Substring(0, strCount) & IO.Path.DirectorySeparatorChar & "itunesrecorder.chm", HelpNavigator.TableOfContents)
 
 
 	End Sub

@@ -33,9 +33,13 @@ Public Class RecorderTests
         Return WaitFor(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(form) form.Text = text AndAlso form.IsHandleCreated))
     End Function
 
-    Private Function Start() As frmMain
+    Private Sub Run()
         program = New Threading.Thread(Sub() GetType(frmMain).Assembly.EntryPoint.Invoke(Nothing, Nothing))
         program.Start()
+    End Sub
+
+    Private Function Start() As frmMain
+        Run()
         Return WaitFor(Function() Application.OpenForms.OfType(Of frmMain).FirstOrDefault(Function(form) form.IsHandleCreated))
     End Function
 
@@ -99,8 +103,7 @@ Public Class RecorderTests
     <Fact>
     Public Sub EndsWhenITunesIsNotInstalled()
         Environment.SetEnvironmentVariable("ITUNES_NOWPLAYING", Nothing)
-        program = New Threading.Thread(Sub() GetType(frmMain).Assembly.EntryPoint.Invoke(Nothing, Nothing))
-        program.Start()
+        Run()
         Dim message As Form = OpenForm("Error")
         message.Invoke(New Action(AddressOf message.Close))
         Assert.True(program.Join(10000))
@@ -116,6 +119,10 @@ Public Class RecorderTests
         WaitFor(Function() If(about.Visible, Nothing, "closed"))
     End Sub
 
+    Private Shared Function Preview(ByVal fileName As String) As String
+        Return IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "iTunes Previews", fileName)
+    End Function
+
     Private Shared Function Status(ByVal window As frmMain) As String
         Return OnWindow(window, Function() window.LabelItem1.Text)
     End Function
@@ -123,7 +130,7 @@ Public Class RecorderTests
     <Fact>
     Public Sub RecordsAPreviewIntoATaggedMp3OnlyWhenSwitchedOn()
         Environment.SetEnvironmentVariable("WAVEIN_WAV", LoudWav())
-        Dim mp3 As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "iTunes Previews", "Artist_A - Song A.mp3")
+        Dim mp3 As String = Preview("Artist_A - Song A.mp3")
         If IO.File.Exists(mp3) Then IO.File.Delete(mp3)
         Dim window As frmMain = Start()
         IO.File.WriteAllLines(nowPlaying, {"Song A", "Artist/A", "Album A"})
@@ -149,7 +156,7 @@ Public Class RecorderTests
         IO.File.WriteAllLines(nowPlaying, {"Song B", "Artist B", "Album B"})
         Threading.Thread.Sleep(3000)
         Assert.StartsWith("Saved Artist B - Song B.mp3", Status(window))
-        Dim mp3 As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "iTunes Previews", "Artist B - Song B.mp3")
+        Dim mp3 As String = Preview("Artist B - Song B.mp3")
         Assert.InRange(TagLib.File.Create(mp3).Properties.Duration.TotalSeconds, 0.5, 1.5)
         IO.File.Delete(mp3)
 

@@ -158,10 +158,12 @@ Partial Friend Class frmMain
 			End If
 		ElseIf playing = False Then
 			songname = ""
-		ElseIf iTunesApp.CurrentTrack.Name <> songname Or iTunesApp.CurrentTrack.Artist <> artistname Then
-			songname = iTunesApp.CurrentTrack.Name
-			artistname = iTunesApp.CurrentTrack.Artist
-			albumname = iTunesApp.CurrentTrack.Album
+		Else
+			Dim track = iTunesApp.CurrentTrack
+			If track.Name = songname And track.Artist = artistname Then Exit Sub
+			songname = track.Name
+			artistname = track.Artist
+			albumname = track.Album
 			Dim folder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "iTunes Previews")
 			IO.Directory.CreateDirectory(folder)
 			filename = artistname & " - " & songname & ".mp3"

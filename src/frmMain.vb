@@ -71,6 +71,7 @@ Partial Friend Class frmMain
             Else
                 MsgBox("iTunes not installed, closing...", MsgBoxStyle.Critical, "Error")
                 Application.Exit()
+                Exit Sub
             End If
         End If
 
@@ -222,6 +223,7 @@ Partial Friend Class frmMain
 			.StartInfo.Arguments = "shell32.dll,Control_RunDLL mmsys.cpl"
 			.StartInfo.FileName = "Rundll32.exe"
 			.Start()
+			.Dispose()
 		End With
 		
 	End Sub

@@ -1,7 +1,8 @@
 ' Stand-in for ITDETECTORLib and iTunesLib, iTunes' COM type libraries: iTunes is a host program
-' not on this machine, and there is no COM. iTunes counts as installed when the environment
-' variable ITUNES_NOWPLAYING is set; it plays the track whose three lines (name, artist, album)
-' stand in the file that ITUNES_NOWPLAYING names, and is stopped when that file is missing or empty.
+' not on this machine, and there is no COM. iTunes counts as installed, and iTunesApp can be
+' created, only when the environment variable ITUNES_NOWPLAYING is set; it plays the track whose
+' three lines (name, artist, album) stand in the file that ITUNES_NOWPLAYING names, and is stopped
+' when that file is missing or empty.
 
 Namespace ITDETECTORLib
 
@@ -29,6 +30,11 @@ Namespace iTunesLib
     End Class
 
     Public Class iTunesApp
+        ' Like the COM object, it can't be created where iTunes isn't installed.
+        Public Sub New()
+            If Not New ITDETECTORLib.iTunesDetector().IsiTunesAvailable Then Throw New Runtime.InteropServices.COMException("iTunes is not installed")
+        End Sub
+
         ' The lines of the now-playing file, read anew each time; none when iTunes is stopped.
         Private Function NowPlaying() As String()
             Dim path As String = Environment.GetEnvironmentVariable("ITUNES_NOWPLAYING")

@@ -103,10 +103,15 @@ Public Class RecorderTests
     <Fact>
     Public Sub EndsWhenITunesIsNotInstalled()
         Environment.SetEnvironmentVariable("ITUNES_NOWPLAYING", Nothing)
+        Dim thrown As Exception = Nothing
+        Dim record As New Threading.ThreadExceptionEventHandler(Sub(sender, e) thrown = e.Exception)
+        AddHandler Application.ThreadException, record
         Run()
         Dim message As Form = OpenForm("Error")
         message.Invoke(New Action(AddressOf message.Close))
         Assert.True(program.Join(10000))
+        RemoveHandler Application.ThreadException, record
+        Assert.Null(thrown)
     End Sub
 
     <Fact>

@@ -203,12 +203,11 @@ Partial Friend Class frmMain
 	End Sub
 	
 	Private Sub ButtonItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem1.Click
-		Dim result As Object
 		' TopMost is cleared so the About dialog is not hidden under this form.
 		Me.TopMost = False
 		On Error Resume Next
 		about.Dispose()
-		result = about.ShowDialog
+		about.ShowDialog()
 		Me.TopMost = True
 	End Sub
 	
